@@ -1,0 +1,7 @@
+#Region " Собственный код "
+
+#Region " Окно загрузки "
+
+#End Region
+
+#End Region

@@ -1,0 +1,3 @@
+#Region " Собственный код "
+
+#End Region
