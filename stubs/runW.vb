@@ -10,6 +10,7 @@ Public Class runW
     ' The last link the status text showed (the StatusTextChanged handlers keep it).
     Public lastLink As String = ""
     Private stranica As String = ""
+    Private statusStroka As String = ""
     Private ReadOnly pokaz As New Label With {.Dock = DockStyle.Fill, .BackColor = Drawing.Color.White}
 
     Public Sub New()
@@ -27,6 +28,18 @@ Public Class runW
         Dim u As Uri = Nothing
         Dim put As String = If(Uri.TryCreate(adres, UriKind.Absolute, u) AndAlso u.IsFile, u.LocalPath, PolnyiPut(adres))
         If File.Exists(put) Then Pokazat(File.ReadAllText(put), New Uri(put))
+    End Sub
+
+    Public Overrides ReadOnly Property StatusText As String
+        Get
+            Return statusStroka
+        End Get
+    End Property
+
+    ' The engine's status line: what it shows, such as the address of a link pointed at.
+    Public Sub PokazatStatus(ByVal text As String)
+        statusStroka = text
+        OnStatusTextChanged(EventArgs.Empty)
     End Sub
 
     Private Sub Pokazat(ByVal text As String, ByVal adres As Uri)

@@ -65,3 +65,57 @@ Public Module Программа
            End Sub)
     End Sub
 End Module
+
+Public Module Действия
+    ' Raises a control's event as the framework does, through its protected On... method.
+    Public Sub Вызвать(ByVal obj As Object, ByVal метод As String, ByVal e As Object)
+        UI(Sub() obj.GetType().GetMethod(метод, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(obj, {e}))
+    End Sub
+
+    ' Answers the next modal dialog: waits for it to show, then hands it to the step on the UI thread.
+    Public Sub ОтветитьДиалогу(ByVal шаг As Action(Of Form))
+        Dim диалог As Form = Nothing
+        Assert.True(Ждать(Function()
+                              диалог = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                              Return диалог IsNot Nothing
+                          End Function))
+        UI(Sub() шаг(диалог))
+        Assert.True(Ждать(Function() Not диалог.Visible))
+    End Sub
+
+    ' Types a file name into an open-file dialog and presses its Open button, as the user does.
+    Public Sub ВыбратьФайл(ByVal диалог As Form, ByVal путь As String)
+        Dim все As New List(Of Control)
+        Dim собрать As Action(Of Control) = Sub(c)
+                                               все.Add(c)
+                                               For Each д As Control In c.Controls : собрать(д) : Next
+                                           End Sub
+        собрать(диалог)
+        все.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = путь
+        все.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+    End Sub
+
+    ' Clears the stock as "New chords" does.
+    Public Sub НовыйСток()
+        Щёлкнуть("Окно программы.Меню программы GC Новые аккорды")
+    End Sub
+
+    ' Clicks a cell of the tone table.
+    Public Sub ЩёлкнутьЯчейку(ByVal строка As Integer, ByVal столбец As Integer)
+        Dim т As DataGridView = Э("Окно программы.Таблица тонов")
+        UI(Sub() т.CurrentCell = т.Rows(строка).Cells(столбец))
+        Вызвать(т, "OnCellClick", New DataGridViewCellEventArgs(столбец, строка))
+    End Sub
+
+    Public Function Текст(ByVal имя As String) As String
+        Return UI(Function() CStr(Э(имя).Props.Text))
+    End Function
+
+    Public Function Страница(ByVal имя As String) As String
+        Return UI(Function() CStr(Э(имя).Props.Documenttext))
+    End Function
+
+    Public Function Файл(ByVal путь As String) As String
+        Return IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, путь))
+    End Function
+End Module
