@@ -45,10 +45,7 @@ Public Class PoleznieObj
 
         ' A picture of the control with that unique name, as it is drawn now.
         Public Function Screenshotofobject(ByVal uniqName As String) As Image
-            Dim c As Control = DirectCast(RunProj.GetObjFromUniqName(uniqName), Control)
-            Dim kartinka As New Bitmap(Math.Max(1, c.Width), Math.Max(1, c.Height))
-            c.DrawToBitmap(kartinka, New Rectangle(Point.Empty, kartinka.Size))
-            Return kartinka
+            Return Snimok(DirectCast(RunProj.GetObjFromUniqName(uniqName), Control))
         End Function
 
         Private Shared Function Kodirovat(ByVal imya As String) As Encoding

@@ -83,8 +83,7 @@ Public Class runPrD
 
     Protected Overrides Sub OnPrintPage(ByVal e As PrintPageEventArgs)
         MyBase.OnPrintPage(e)
-        Using kartinka As New Bitmap(Pechataemoe.Width, Pechataemoe.Height)
-            Pechataemoe.DrawToBitmap(kartinka, New Rectangle(Point.Empty, kartinka.Size))
+        Using kartinka As Bitmap = Snimok(Pechataemoe)
             Dim m As Double = Math.Min(1, Math.Min(e.MarginBounds.Width / kartinka.Width, e.MarginBounds.Height / kartinka.Height))
             e.Graphics.DrawImage(kartinka, e.MarginBounds.X, e.MarginBounds.Y, CInt(kartinka.Width * m), CInt(kartinka.Height * m))
         End Using

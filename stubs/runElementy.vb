@@ -14,6 +14,22 @@ Friend Module Obshchee
         Return Image.FromFile(PolnyiPut(CStr(value)))
     End Function
 
+    ' A picture of a control as it is drawn now, with its shown children over it (Mono's DrawToBitmap
+    ' draws the control alone).
+    Friend Function Snimok(ByVal c As Control) As Bitmap
+        Dim kartinka As New Bitmap(Math.Max(1, c.Width), Math.Max(1, c.Height))
+        c.DrawToBitmap(kartinka, New Rectangle(Point.Empty, kartinka.Size))
+        Using g As Graphics = Graphics.FromImage(kartinka)
+            For i As Integer = c.Controls.Count - 1 To 0 Step -1
+                If Not c.Controls(i).Visible Then Continue For
+                Using d As Bitmap = Snimok(c.Controls(i))
+                    g.DrawImage(d, c.Controls(i).Left, c.Controls(i).Top)
+                End Using
+            Next
+        End Using
+        Return kartinka
+    End Function
+
     Friend Function Tsvet(ByVal imya As String) As Color
         Select Case LCase(imya)
             Case "синий" : Return Color.Blue
