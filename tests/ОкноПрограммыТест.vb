@@ -57,16 +57,13 @@ Public Class ОкноПрограммыТест
         Щёлкнуть("Окно программы.Меню аккордов Пункт1")
     End Sub
 
-    ' Job 17: a text box refuses only what it is set to refuse.
+    ' Job 17: a text box refuses only what it is set to refuse; refused characters do not appear.
     <Fact>
     Public Sub ИмяНабораНеПринимаетЗнаковНедопустимыхВИмениФайла()
-        Dim имя As New KeyPressEventArgs("?"c), буква As New KeyPressEventArgs("a"c), печать As New KeyPressEventArgs("?"c)
-        Вызвать(Э("Окно сохранения аккордов.Текст названия аккордов"), "OnKeyPress", имя)
-        Вызвать(Э("Окно сохранения аккордов.Текст названия аккордов"), "OnKeyPress", буква)
-        Вызвать(Э("Окно распечатки.Текст названия печати"), "OnKeyPress", печать)
-        Assert.True(имя.Handled)
-        Assert.False(буква.Handled)
-        Assert.False(печать.Handled)
+        Напечатать("Окно сохранения аккордов.Текст названия аккордов", "a?b/c")
+        Напечатать("Окно распечатки.Текст названия печати", "a?b/c")
+        Assert.Equal("abc", Текст("Окно сохранения аккордов.Текст названия аккордов"))
+        Assert.Equal("a?b/c", Текст("Окно распечатки.Текст названия печати"))
     End Sub
 
     ' Job 18: the last link is remembered; a link that asks for a new window opens in the same browser.

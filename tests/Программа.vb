@@ -95,6 +95,17 @@ Public Module Действия
         все.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
     End Sub
 
+    ' Types text into a text box key by key: a key whose KeyPress is handled does not appear.
+    Public Sub Напечатать(ByVal имя As String, ByVal текст As String)
+        Dim поле As TextBox = Э(имя)
+        UI(Sub() поле.Text = "")
+        For Each знак As Char In текст
+            Dim e As New KeyPressEventArgs(знак)
+            Вызвать(поле, "OnKeyPress", e)
+            If Not e.Handled Then UI(Sub() поле.AppendText(знак))
+        Next
+    End Sub
+
     ' Clears the stock as "New chords" does.
     Public Sub НовыйСток()
         Щёлкнуть("Окно программы.Меню программы GC Новые аккорды")
