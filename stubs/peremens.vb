@@ -61,16 +61,12 @@ Public Class Proekt
     End Function
 End Class
 
-' Brackets every handler: the object, the event arguments and the event's name.
+' Brackets every handler (object, event arguments, event name); the generated code reads nothing
+' back from it, so this stand-in keeps nothing.
 Public Class PropertysSobyt
-    Public ReadOnly Obj As Object, E As Object, Imya As String
-    Public Zaversheno As Boolean
-
     Public Sub New(ByVal obj As Object, ByVal e As Object, Optional ByVal roditel As Object = Nothing, Optional ByVal imya As String = "")
-        Me.Obj = obj : Me.E = e : Me.Imya = imya
     End Sub
 
     Public Sub Zavershit()
-        Zaversheno = True
     End Sub
 End Class
