@@ -96,9 +96,12 @@ Public Class runPrD
         End Sub
 
         Public Sub ShowPrevDialog()
+            ' Mono's preview leaves its own controller on the document; the printer's is put back.
+            Dim kontroller As PrintController = c.PrintController
             Using d As New PrintPreviewDialog With {.Document = c}
                 d.ShowDialog()
             End Using
+            c.PrintController = kontroller
         End Sub
 
         Public Sub ShowPageDialog()

@@ -25,8 +25,15 @@ Public Class ОкнаТест
     Public Sub ПечатьДаётPdf()
         Щёлкнуть("Окно программы.В сток 1")
         Щёлкнуть("Окно программы.Меню программы GC Печать")
+        ' The preview is closed only once it has drawn its page, as the user sees it.
+        Dim документ As runPrD = Э("Окно распечатки.Окно печати")
+        Dim нарисована As Boolean = False
+        Dim отметить As Drawing.Printing.PrintPageEventHandler = Sub() нарисована = True
+        UI(Sub() AddHandler документ.PrintPage, отметить)
         UIПозже(Sub() Щёлкнуть("Окно распечатки.Меню печати Предварительный просмотр"))
+        Assert.True(Ждать(Function() нарисована))
         ОтветитьДиалогу(Sub(f) f.Close())
+        UI(Sub() RemoveHandler документ.PrintPage, отметить)
         UIПозже(Sub() Щёлкнуть("Окно распечатки.Меню печати Настройки печати"))
         ОтветитьДиалогу(Sub(f) f.DialogResult = DialogResult.Cancel)
         Dim папка As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
