@@ -39,11 +39,7 @@ Public Class ОкнаТест
         Dim папка As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim было As Integer = If(IO.Directory.Exists(папка), IO.Directory.GetFiles(папка, "*.pdf").Length, 0)
         Щёлкнуть("Окно распечатки.Меню печати Печать")
-        Dim конец As DateTime = DateTime.Now.AddSeconds(60)
-        While DateTime.Now < конец AndAlso Not (IO.Directory.Exists(папка) AndAlso IO.Directory.GetFiles(папка, "*.pdf").Length > было)
-            Threading.Thread.Sleep(250)
-        End While
-        Assert.True(IO.Directory.GetFiles(папка, "*.pdf").Length > было)
+        Assert.True(Ждать(Function() IO.Directory.Exists(папка) AndAlso IO.Directory.GetFiles(папка, "*.pdf").Length > было, 60))
         UI(Sub() Форма("Окно распечатки").Close())
     End Sub
 
