@@ -169,7 +169,7 @@ Partial Module CodeAlg
         ' reflect the folder chosen in this dialog.
         RunProj.GetObjFromUniqName("Окно сохранения аккордов.Окно папок").Props.Showdialog()
 
-        RunProj.GetObjFromUniqName("Окно сохранения аккордов.Память пути").Props.Value = RunProj.GetObjFromUniqName("Окно сохранения аккордов.Окно папок").Props.Selectedpath
+        If Not returnBoolean(RunProj.GetObjFromUniqName("Окно сохранения аккордов.Окно папок").Props.Wascancel) Then RunProj.GetObjFromUniqName("Окно сохранения аккордов.Память пути").Props.Value = RunProj.GetObjFromUniqName("Окно сохранения аккордов.Окно папок").Props.Selectedpath
 
         Sobytie.Zavershit()
     End Sub

@@ -53,12 +53,13 @@ Public Class runPD
 
     Public Class Svoistva
         Private ReadOnly c As runPD
+        Public Wascancel As Boolean
         Public Sub New(ByVal c As runPD)
             Me.c = c
         End Sub
 
         Public Sub Showdialog()
-            c.Dialog.ShowDialog()
+            Wascancel = c.Dialog.ShowDialog() <> DialogResult.OK
         End Sub
 
         Public ReadOnly Property Selectedpath As String

@@ -79,6 +79,13 @@ Public Class СтокТест
         Щёлкнуть("Окно программы.В сток 2")
         Щёлкнуть("Окно программы.Меню программы GC Сохранить")
         Assert.True(UI(Function() DirectCast(Э("Окно сохранения аккордов.Окно сохранения аккордов"), Form).Visible))
+        ' A folder remembered by an earlier run, read as at start: Cancel in the folder dialog keeps it.
+        IO.File.WriteAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data/path"), IO.Path.GetTempPath())
+        UI(Sub() Э("Окно сохранения аккордов.Окно сохранения аккордов").RaiseCreated())
+        Dim прежний As String = Текст("Окно сохранения аккордов.Текст папки сохранения")
+        UIПозже(Sub() Щёлкнуть("Окно сохранения аккордов.Кнопка выбора папки сохранения"))
+        ОтветитьДиалогу(Sub(f) f.DialogResult = DialogResult.Cancel)
+        Assert.Equal(прежний, Текст("Окно сохранения аккордов.Текст папки сохранения"))
         UIПозже(Sub() Щёлкнуть("Окно сохранения аккордов.Кнопка выбора папки сохранения"))
         ОтветитьДиалогу(Sub(f)
                             Э("Окно сохранения аккордов.Окно папок").Dialog.SelectedPath = папка
