@@ -1,3 +1,0 @@
-#Region " Собственный код "
-
-#End Region
