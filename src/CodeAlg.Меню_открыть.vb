@@ -4,12 +4,12 @@ Option Explicit On
 Partial Module CodeAlg
 	
 	Public Sub Окно_программы0Меню_программы_GC_Открыть0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Окно_программы0Меню_программы_GC_Открыть0.Click
-		' While RunProj.isINITIALIZATED is true the click is ignored. No pr is created, so
+		' While RunProj.isINITIALIZATED is true the click is ignored. No Sobytie is created, so
 		' Zavershit is not called on that path either.
 		If RunProj.isINITIALIZATED Then Exit Sub
-		' Every path that creates pr ends at Zavershit below. An Exit Sub added after this line
+		' Every path that creates Sobytie ends at Zavershit below. An Exit Sub added after this line
 		' would skip that call.
-		Dim pr As New PropertysSobyt(Окно_программы0Меню_программы_GC_Открыть0.MyObj, e, Nothing, "Клик")
+		Dim Sobytie As New PropertysSobyt(Окно_программы0Меню_программы_GC_Открыть0.MyObj, e, Nothing, "Клик")
 		' This is set before Showdialog so the dialog opens in the folder that Openfile returns
 		' for these arguments.
 		RunProj.GetObjFromUniqName("Окно программы.Окно открытия аккордов").Props.Initialdirectory = RunProj.GetObjFromUniqName("_Полезные объекты._Файлы и папки").Props.Openfile("\data\path", "по умолчанию")
@@ -72,7 +72,7 @@ Partial Module CodeAlg
 			RunProj.GetObjFromUniqName("Окно программы.Браузер стока 12").Props.Documenttext = RunProj.GetObjFromUniqName("Окно программы.Таблица состояния стока").Props.Itemvalue(2, 11)
 		End If
 		' Both the cancel branch and the load branch reach this call.
-		pr.Zavershit()
+		Sobytie.Zavershit()
 	End Sub
 	
 End Module

@@ -11,9 +11,9 @@ Partial Module CodeAlg
         ' is changed.
         If RunProj.isINITIALIZATED = True Then Exit Sub
 
-        ' _Menu_Click1 is paired with Zavershit at the end of this handler. Keep any added steps
+        ' Sobytie is paired with Zavershit at the end of this handler. Keep any added steps
         ' between the two.
-        Dim _Menu_Click1 As New PropertysSobyt(Окно_программы0Меню_программы_GC_Печать0.MyObj, e, Nothing, "Клик")
+        Dim Sobytie As New PropertysSobyt(Окно_программы0Меню_программы_GC_Печать0.MyObj, e, Nothing, "Клик")
 
         ' Each call takes a fresh screenshot of the named panel, so the sheet holds the panel as
         ' it looks at the moment of the click.
@@ -61,7 +61,7 @@ Partial Module CodeAlg
         RunProj.GetObjFromUniqName("Окно распечатки.Окно распечатки").Props.Show()
         RunProj.GetObjFromUniqName("Окно распечатки.Окно распечатки").Props.Focus()
 
-        _Menu_Click1.Zavershit()
+        Sobytie.Zavershit()
 
     End Sub
 

@@ -6,31 +6,31 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED Then Exit Sub
         ' The event object wraps the whole handler, and Zavershit is called only after the window
         ' calls.
-        Dim Saba As New PropertysSobyt(Окно_программы0Меню_программы_GC_Помощь0.MyObj, e, Nothing, "Клик")
+        Dim Sobytie As New PropertysSobyt(Окно_программы0Меню_программы_GC_Помощь0.MyObj, e, Nothing, "Клик")
         ' Show comes before Focus, because focus cannot move to a window that is not visible yet.
         RunProj.GetObjFromUniqName("Окно справки.Окно справки").Props.Show()
         RunProj.GetObjFromUniqName("Окно справки.Окно справки").Props.Focus()
-        Saba.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 
     Public Sub Окно_программы0Меню_программы_GC_О_программе0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Окно_программы0Меню_программы_GC_О_программе0.Click
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Saba As New PropertysSobyt(Окно_программы0Меню_программы_GC_О_программе0.MyObj, e, Nothing, "Клик")
+        Dim Sobytie As New PropertysSobyt(Окно_программы0Меню_программы_GC_О_программе0.MyObj, e, Nothing, "Клик")
         RunProj.GetObjFromUniqName("Окно о программе.Окно о программе").Props.Show()
         RunProj.GetObjFromUniqName("Окно о программе.Окно о программе").Props.Focus()
-        Saba.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 
     Public Sub Окно_программы0Глазки0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Окно_программы0Глазки0.Click
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Saba As New PropertysSobyt(Окно_программы0Глазки0.MyObj, e, Nothing, "Клик")
+        Dim Sobytie As New PropertysSobyt(Окно_программы0Глазки0.MyObj, e, Nothing, "Клик")
         Окно_программы0Меню_программы_GC_Печать0_Click(Окно_программы0Меню_программы_GC_Печать0, Nothing)
-        Saba.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 
     Public Sub Окно_программы0Меню_Русский_язык0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Окно_программы0Меню_Русский_язык0.Click
         If RunProj.isINITIALIZATED Then Exit Sub
-        Dim Saba As New PropertysSobyt(Окно_программы0Меню_Русский_язык0.MyObj, e, Nothing, "Клик")
+        Dim Sobytie As New PropertysSobyt(Окно_программы0Меню_Русский_язык0.MyObj, e, Nothing, "Клик")
         ' Each control is found by its "window.control" name, and these strings must match the
         ' names in the project exactly.
         RunProj.GetObjFromUniqName("Окно программы.Меню программы GC Справка").Props.Text = "Справка"
@@ -76,7 +76,7 @@ Partial Module CodeAlg
         ' The language code "ru" is written to data\lan only after every text has been switched,
         ' so the stored choice matches what the windows show.
         RunProj.GetObjFromUniqName("_Полезные объекты._Файлы и папки").Props.Saveinfile("\data\lan", "ru", "по умолчанию")
-        Saba.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 
 End Module

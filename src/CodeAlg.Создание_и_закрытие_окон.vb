@@ -182,10 +182,10 @@ Partial Module CodeAlg
 
         ' Each handler opens a PropertysSobyt named after its event and closes it with Zavershit;
         ' new steps belong between the two.
-        Dim way As New PropertysSobyt(Окно_загрузки0Окно_загрузки0.MyObj, e, Nothing, "Создание")
+        Dim Sobytie As New PropertysSobyt(Окно_загрузки0Окно_загрузки0.MyObj, e, Nothing, "Создание")
         ' The stopwatch started here drives the loading bar; nothing else advances it.
         RunProj.GetObjFromUniqName("Окно загрузки.Секундомер").Props.Start()
-        way.Zavershit()
+        Sobytie.Zavershit()
 
     End Sub
     '-------- Секундомер: Секундомер
@@ -195,7 +195,7 @@ Partial Module CodeAlg
             Exit Sub
         End If
 
-        Dim way As New PropertysSobyt(Окно_загрузки0Секундомер0.MyObj, e, Nothing, "Тикнул")
+        Dim Sobytie As New PropertysSobyt(Окно_загрузки0Секундомер0.MyObj, e, Nothing, "Тикнул")
 
         ' The bar value is compared with "150" as text, so it must hit exactly 150. Starting from
         ' 0 at one step per tick, that takes 150 ticks.
@@ -209,7 +209,7 @@ Partial Module CodeAlg
         Else
             RunProj.GetObjFromUniqName("Окно загрузки.Полоса загрузки программы").Props.Value = ToDouble(RunProj.GetObjFromUniqName("Окно загрузки.Полоса загрузки программы").Props.Value) + ToDouble("1")
         End If
-        way.Zavershit()
+        Sobytie.Zavershit()
 
     End Sub
     '============== Элемент: Окно_программы
@@ -220,7 +220,7 @@ Partial Module CodeAlg
             Exit Sub
         End If
 
-        Dim way As New PropertysSobyt(Окно_программы0Окно_программы0.MyObj, e, Nothing, "Создание")
+        Dim Sobytie As New PropertysSobyt(Окно_программы0Окно_программы0.MyObj, e, Nothing, "Создание")
         ' This centres the menu inside its panel using integer division. A panel of 500 and a menu
         ' of 301 give X = 199 \ 2 = 99. A menu wider than its panel gets a negative X.
         RunProj.GetObjFromUniqName("Окно программы.Меню аккордов").Props.X = (ToDouble(RunProj.GetObjFromUniqName("Окно программы.Панель аккордов").Props.Width) - ToDouble(RunProj.GetObjFromUniqName("Окно программы.Меню аккордов").Props.Width)) \ 2
@@ -235,18 +235,18 @@ Partial Module CodeAlg
         ' each. SizeChanged repeats these two lines, and both places must change together.
         RunProj.GetObjFromUniqName("Окно программы.Панель 1 звучания").Props.Width = ToDouble(RunProj.GetObjFromUniqName("Окно программы.Окно программы").Props.Width) / 3
         RunProj.GetObjFromUniqName("Окно программы.Панель 3 звучания").Props.Width = ToDouble(RunProj.GetObjFromUniqName("Окно программы.Окно программы").Props.Width) / 3
-        way.Zavershit()
+        Sobytie.Zavershit()
 
     End Sub
     Public Sub Окно_программы0Окно_программы0_Sizechanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно_программы0Окно_программы0.SizeChanged
         If RunProj.isINITIALIZATED = True Then
             Exit Sub
         End If
-        Dim way As New PropertysSobyt(Окно_программы0Окно_программы0.MyObj, e, Nothing, "Изменились размеры")
+        Dim Sobytie As New PropertysSobyt(Окно_программы0Окно_программы0.MyObj, e, Nothing, "Изменились размеры")
         ' This keeps panels 1 and 3 at a third of the window width on every resize.
         RunProj.GetObjFromUniqName("Окно программы.Панель 1 звучания").Props.Width = ToDouble(RunProj.GetObjFromUniqName("Окно программы.Окно программы").Props.Width) / 3
         RunProj.GetObjFromUniqName("Окно программы.Панель 3 звучания").Props.Width = ToDouble(RunProj.GetObjFromUniqName("Окно программы.Окно программы").Props.Width) / 3
-        way.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 
     Public Sub Окно_программы0Окно_программы0_Formclosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Окно_программы0Окно_программы0.FormClosing
@@ -255,9 +255,9 @@ Partial Module CodeAlg
         End If
         ' End halts the whole process at once, so closing the main window stops the program even
         ' while other windows are open or hidden.
-        Dim way As New PropertysSobyt(Окно_программы0Окно_программы0.MyObj, e, Nothing, "Закрытие окна")
+        Dim Sobytie As New PropertysSobyt(Окно_программы0Окно_программы0.MyObj, e, Nothing, "Закрытие окна")
         End
-        way.Zavershit()
+        Sobytie.Zavershit()
     End Sub
     '============== Таблица: Таблица тонов
     '-------- Таблица: Таблица тонов
@@ -266,11 +266,11 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED = True Then
             Exit Sub
         End If
-        Dim way As New PropertysSobyt(Окно_программы0Таблица_тонов0.MyObj, e, Nothing, "Клик по ячейке")
+        Dim Sobytie As New PropertysSobyt(Окно_программы0Таблица_тонов0.MyObj, e, Nothing, "Клик по ячейке")
         ' The address is the stored folder followed by the selected row and column, joined with no
         ' separator.
         RunProj.GetObjFromUniqName("Окно программы.Адрес ячейки").Props.Text = RunProj.GetObjFromUniqName("Окно программы.Память каталога").Props.Value & RunProj.GetObjFromUniqName("Окно программы.Таблица тонов").Props.Selectedrows & RunProj.GetObjFromUniqName("Окно программы.Таблица тонов").Props.Selectedcolumns
-        way.Zavershit()
+        Sobytie.Zavershit()
     End Sub
     '============== Меню: Меню аккордов
     '-------- Пункт меню: Пункт 1
@@ -278,11 +278,11 @@ Partial Module CodeAlg
         If RunProj.isINITIALIZATED = True Then
             Exit Sub
         End If
-        Dim way As New PropertysSobyt(Окно_программы0Меню_аккордов_Пункт10.MyObj, e, Nothing, "Клик")
+        Dim Sobytie As New PropertysSobyt(Окно_программы0Меню_аккордов_Пункт10.MyObj, e, Nothing, "Клик")
         ' Choosing this item reloads the default table and resets the stored folder to match it.
         RunProj.GetObjFromUniqName("Окно программы.Таблица тонов").Props.Rows = RunProj.GetObjFromUniqName("_Полезные объекты._Файлы и папки").Props.Openfile("\data\base\A\000", "по умолчанию")
         RunProj.GetObjFromUniqName("Окно программы.Память каталога").Props.Value = "data\base\A\"
-        way.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 
 

@@ -5,11 +5,11 @@ Partial Module CodeAlg
 
     Public Sub Окно_сообщения_стока0Окно_сообщения_стока0_Created(ByVal sender As Object, ByVal e As System.EventArgs) Handles Окно_сообщения_стока0Окно_сообщения_стока0.Created
         ' While RunProj.isINITIALIZATED is true the handler leaves at once, so none of the texts
-        ' below are set and s is never created.
+        ' below are set and Sobytie is never created.
         If RunProj.isINITIALIZATED Then Exit Sub
-        ' s is closed by s.Zavershit() at the end, so any new exit added after this line must
+        ' Sobytie is closed by Sobytie.Zavershit() at the end, so any new exit added after this line must
         ' still reach that call.
-        Dim s As New PropertysSobyt(Окно_сообщения_стока0Окно_сообщения_стока0.MyObj, e, Nothing, "Создание")
+        Dim Sobytie As New PropertysSobyt(Окно_сообщения_стока0Окно_сообщения_стока0.MyObj, e, Nothing, "Создание")
         '...................................................................................
         'Здесь записываем код, который выполняется при создании объекта
 
@@ -122,7 +122,7 @@ Partial Module CodeAlg
             RunProj.GetObjFromUniqName("Окно программы.Меню Английский язык").Props.Image = "Никакой"
         End If
         '...................................................................................
-        s.Zavershit()
+        Sobytie.Zavershit()
     End Sub
 
 
