@@ -207,7 +207,7 @@ Partial Module CodeAlg
             RunProj.GetObjFromUniqName("Окно программы.Окно программы").Props.Show()
 
         Else
-            RunProj.GetObjFromUniqName("Окно загрузки.Полоса загрузки программы").Props.Value = ToDouble(RunProj.GetObjFromUniqName("Окно загрузки.Полоса загрузки программы").Props.Value) + ToDouble("1")
+            RunProj.GetObjFromUniqName("Окно загрузки.Полоса загрузки программы").Props.Value = ToDouble(RunProj.GetObjFromUniqName("Окно загрузки.Полоса загрузки программы").Props.Value) + 1
         End If
         Sobytie.Zavershit()
 

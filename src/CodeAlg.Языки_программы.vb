@@ -15,7 +15,7 @@ Partial Module CodeAlg
 
         RunProj.GetObjFromUniqName("Окно сообщения стока.проверка языка").Props.Text = RunProj.GetObjFromUniqName("_Полезные объекты._Файлы и папки").Props.Openfile("\data\lan", "по умолчанию")
         'Выбираем режим языка программы
-        If returnBoolean(CStr(UCase(RunProj.GetObjFromUniqName("Окно сообщения стока.проверка языка").Props.Text) = UCase("en"))) Then
+        If returnBoolean(UCase(RunProj.GetObjFromUniqName("Окно сообщения стока.проверка языка").Props.Text) = UCase("en")) Then
             ' The UCase on both sides makes the match ignore case, so "en", "EN" and "En" all
             ' select English. Spaces or a line break around the stored value are not trimmed, so "
             ' en" or "en" plus a newline falls through to the Russian branch. So does an empty
