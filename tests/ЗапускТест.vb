@@ -1,5 +1,5 @@
 Public Class ЗапускТест
-    ' Job 1: the loading window's bar runs to 150, then it hides and the main window shows.
+    ' The loading window's bar runs to 150, then it hides and the main window shows.
     <Fact>
     Public Sub ЗагрузкаДоходитДо150ИПоказываетГлавноеОкно()
         Запустить()

@@ -8,7 +8,7 @@ Public Class ОкнаТест
         Return DirectCast(Э(имя & "." & имя), runF)
     End Function
 
-    ' Job 11: the eye picture opens the print window with a picture and caption of each stock slot.
+    ' The eye picture opens the print window with a picture and caption of each stock slot.
     <Fact>
     Public Sub ГлазкиПоказываютОкноРаспечатки()
         Щёлкнуть("Окно программы.В сток 1")
@@ -20,7 +20,7 @@ Public Class ОкнаТест
         UI(Sub() Форма("Окно распечатки").Close())
     End Sub
 
-    ' Job 12: preview and page settings show their dialogs; Print gives a PDF of the print panel.
+    ' Preview and page settings show their dialogs; Print gives a PDF of the print panel.
     <Fact>
     Public Sub ПечатьДаётPdf()
         Щёлкнуть("Окно программы.В сток 1")
@@ -43,7 +43,7 @@ Public Class ОкнаТест
         UI(Sub() Форма("Окно распечатки").Close())
     End Sub
 
-    ' Job 13: the help window's two topics switch the picture and the colours.
+    ' The help window's two topics switch the picture and the colours.
     <Fact>
     Public Sub СправкаПереключаетТемы()
         Щёлкнуть("Окно программы.Меню программы GC Помощь")
@@ -55,7 +55,7 @@ Public Class ОкнаТест
         UI(Sub() Форма("Окно справки").Close())
     End Sub
 
-    ' Job 14: the about window's link opens in the desktop's browser.
+    ' The about window's link opens in the desktop's browser.
     <Fact>
     Public Sub СсылкаОткрываетсяВБраузере()
         Dim журнал As String = Environment.GetEnvironmentVariable("BROWSER_LOG")
@@ -72,7 +72,7 @@ Public Class ОкнаТест
         UI(Sub() Форма("Окно о программе").Close())
     End Sub
 
-    ' Job 15: English switches the texts of every window and is remembered; at start it is applied again.
+    ' English switches the texts of every window and is remembered; at start it is applied again.
     <Fact>
     Public Sub АнглийскийЗапоминается()
         Щёлкнуть("Окно программы.Меню Английский язык")
@@ -92,7 +92,7 @@ Public Class ОкнаТест
         Assert.Equal("ru", Файл("data/lan"))
     End Sub
 
-    ' Job 16: a secondary window hides on closing and can be shown again.
+    ' A secondary window hides on closing and can be shown again.
     <Fact>
     Public Sub ВторостепенноеОкноСкрываетсяИПоказываетсяСнова()
         Щёлкнуть("Окно программы.Меню программы GC Сохранить")

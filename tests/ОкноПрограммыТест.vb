@@ -3,7 +3,7 @@ Public Class ОкноПрограммыТест
         ГлавноеОкно()
     End Sub
 
-    ' Job 2: Created loads key A, the selected chord's pages, centres menu and table, sizes the panels.
+    ' Created loads key A, the selected chord's pages, centres menu and table, sizes the panels.
     <Fact>
     Public Sub ОткрытиеЗагружаетТональностьA()
         Dim окно As runF = Э("Окно программы.Окно программы")
@@ -22,7 +22,7 @@ Public Class ОкноПрограммыТест
            End Sub)
     End Sub
 
-    ' Job 3: a resize keeps voicing panels 1 and 3 a third of the width.
+    ' A resize keeps voicing panels 1 and 3 a third of the width.
     <Fact>
     Public Sub РазмерПанелейСледуетЗаОкном()
         UI(Sub() Э("Окно программы.Окно программы").Props.Width = 1200)
@@ -31,7 +31,7 @@ Public Class ОкноПрограммыТест
         UI(Sub() Э("Окно программы.Окно программы").Props.Width = 1000)
     End Sub
 
-    ' Job 4: each key item loads its folder's table, and the folder memory and address follow.
+    ' Each key item loads its folder's table, and the folder memory and address follow.
     <Fact>
     Public Sub ТональностьЗагружаетСвоюТаблицу()
         Dim папка As String = "B(A_diez)"
@@ -42,7 +42,7 @@ Public Class ОкноПрограммыТест
         Щёлкнуть("Окно программы.Меню аккордов Пункт1")
     End Sub
 
-    ' Job 5: a chord cell loads its name page and three fingerings; a cell with no files gives empty pages.
+    ' A chord cell loads its name page and three fingerings; a cell with no files gives empty pages.
     <Fact>
     Public Sub АккордЗагружаетСтраницы()
         Щёлкнуть("Окно программы.Меню аккордов Пункт3")
@@ -57,7 +57,7 @@ Public Class ОкноПрограммыТест
         Щёлкнуть("Окно программы.Меню аккордов Пункт1")
     End Sub
 
-    ' Job 17: a text box refuses only what it is set to refuse; refused characters do not appear.
+    ' A text box refuses only what it is set to refuse; refused characters do not appear.
     <Fact>
     Public Sub ИмяНабораНеПринимаетЗнаковНедопустимыхВИмениФайла()
         Напечатать("Окно сохранения аккордов.Текст названия аккордов", "a?b/c")
@@ -66,7 +66,7 @@ Public Class ОкноПрограммыТест
         Assert.Equal("a?b/c", Текст("Окно распечатки.Текст названия печати"))
     End Sub
 
-    ' Job 18: the last link is remembered; a link that asks for a new window opens in the same browser.
+    ' The last link is remembered; a link that asks for a new window opens in the same browser.
     <Fact>
     Public Sub СсылкаНовогоОкнаОткрываетсяВТомЖеБраузере()
         Dim браузер As runW = Э("Окно программы.Браузер 2 звучания")

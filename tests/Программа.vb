@@ -6,7 +6,7 @@ Public Module Программа
     Private поток As Thread
     Private связь As Control
 
-    ' Starts the program once, as Sub Main does, and waits for the main window (job 1).
+    ' Starts the program once, as Sub Main does, and waits for the main window.
     Public Sub Запустить()
         SyncLock GetType(Программа)
             If поток IsNot Nothing Then Return
@@ -51,7 +51,7 @@ Public Module Программа
         Return False
     End Function
 
-    ' The program started and its main window shown, as every job but the start needs.
+    ' The program started and its main window shown, as every test but the start's needs.
     Public Sub ГлавноеОкно()
         Запустить()
         Assert.True(Ждать(Function() DirectCast(Э("Окно программы.Окно программы"), Form).Visible))

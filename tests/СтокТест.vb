@@ -13,7 +13,7 @@ Public Class СтокТест
         Return UI(Function() CStr(Э("Окно программы.Таблица состояния стока").Props.Itemvalue(строка, столбец)))
     End Function
 
-    ' Job 6: a fingering goes into the first hidden slot, titled with the chord; the state table follows.
+    ' A fingering goes into the first hidden slot, titled with the chord; the state table follows.
     <Fact>
     Public Sub ЗвучаниеИдётВПервуюСвободнуюЯчейку()
         ЩёлкнутьЯчейку(0, 2)
@@ -43,7 +43,7 @@ Public Class СтокТест
         Assert.False(UI(Function() сообщение.IsDisposed))
     End Sub
 
-    ' Job 7: closing a slot hides it and empties its title; the state table and the print picture follow.
+    ' Closing a slot hides it and empties its title; the state table and the print picture follow.
     <Fact>
     Public Sub ЗакрытиеЯчейки()
         Щёлкнуть("Окно программы.В сток 1")
@@ -58,7 +58,7 @@ Public Class СтокТест
         UI(Sub() Э("Окно распечатки.Окно распечатки").Close())
     End Sub
 
-    ' Job 8: "New chords" hides every slot and sets the titles.
+    ' "New chords" hides every slot and sets the titles.
     <Fact>
     Public Sub НовыйНаборОчищаетСток()
         Щёлкнуть("Окно программы.В сток 1")
@@ -70,7 +70,7 @@ Public Class СтокТест
         Assert.Equal("Аккорды", Текст("Окно распечатки.Текст названия печати"))
     End Sub
 
-    ' Jobs 9 and 10: the save window writes the stock to folder\name.gcl, and Open restores it.
+    ' The save window writes the stock to folder\name.gcl, and Open restores it.
     <Fact>
     Public Sub СохранённыйСтокОткрываетсяСнова()
         Dim папка As String = IO.Path.Combine(IO.Path.GetTempPath(), "gcl-" & Guid.NewGuid().ToString("N"))
